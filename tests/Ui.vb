@@ -63,7 +63,6 @@ Module Ui
     Function ShowMain() As main
         Dim form = Right_Click_Extenderv2.My.MyProject.Forms.main
         form.Show()
-        Application.DoEvents()
         Return form
     End Function
 
