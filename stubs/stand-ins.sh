@@ -5,4 +5,5 @@ STUBS="$(cd "$(dirname "${BASH_SOURCE[0]}")" && pwd)"
 dotnet build -nologo -v q "$STUBS/regedit" > /dev/null || { echo "building the regedit stand-in failed" >&2; exit 1; }
 mkdir -p /windows/system32
 ln -sf "$STUBS/regedit.exe" /windows/regedit.exe
+ln -sf "$STUBS/rstrui.exe" /windows/system32/rstrui.exe
 export PATH="$STUBS:$PATH"
