@@ -162,8 +162,8 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' The drive group has only four entries. Unlike the desktop and computer subs, it leaves the
-    ''' Shift-only and icon buttons enabled or disabled as they were.
+    ''' The drive group has only four entries. Like the desktop and computer subs, it enables the
+    ''' Shift-only and icon buttons, and uncheckdrive disables them.
     ''' </summary>
     Private Sub checkdrive()
         chkdriveyes.Checked = False
@@ -172,6 +172,8 @@ Partial Public Class main
         chkdrivesdefrag.Checked = True
         chkdrivescleanup.Checked = True
         chkdrivesmanage.Checked = True
+        tsbfiledeskcompselectallclick.Enabled = True
+        tsbfiledeskcompselectallicon.Enabled = True
     End Sub
     ''' <summary>
     ''' Mirror of checkdrive: chkdriveyes becomes True and all four drive entries are cleared.
@@ -183,6 +185,8 @@ Partial Public Class main
         chkdrivesdefrag.Checked = False
         chkdrivescleanup.Checked = False
         chkdrivesmanage.Checked = False
+        tsbfiledeskcompselectallclick.Enabled = False
+        tsbfiledeskcompselectallicon.Enabled = False
     End Sub
 
     ''' <summary>
@@ -300,7 +304,7 @@ Partial Public Class main
     Private Sub checkcompclick()
         chkclickcomp.Checked = False
         tsbfiledeskcompselectallclick.Text = "Disselect All Shift+Click Options"
-        chkcompadmintools.Checked = True
+        chkcompadmclick.Checked = True
         chkcompgodmodeclick.Checked = True
         chkcompcalclick.Checked = True
         chkcompmanageclick.Checked = True
@@ -333,7 +337,7 @@ Partial Public Class main
     Private Sub uncheckcompclick()
         chkclickcomp.Checked = True
         tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
-        chkcompadmintools.Checked = False
+        chkcompadmclick.Checked = False
         chkcompgodmodeclick.Checked = False
         chkcompcalclick.Checked = False
         chkcompmanageclick.Checked = False
@@ -362,21 +366,23 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' The drive Shift-only entries keep no flag checkbox. This sub only sets a caption and the
-    ''' four drive boxes, so any state tracking is up to the caller.
+    ''' Selects the four Shift-only drive entries, with chkclickdrive set to False and the
+    ''' Shift+Click caption updated.
     ''' </summary>
     Private Sub checkdriveclick()
-        tsbfiledeskcompselect.Text = "Disselect All Shift+Click Options"
+        chkclickdrive.Checked = False
+        tsbfiledeskcompselectallclick.Text = "Disselect All Shift+Click Options"
         chkdrivesadminclick.Checked = True
         chkdrivesdefragclick.Checked = True
         chkdrivescleanupclick.Checked = True
         chkdrivesmanageclick.Checked = True
     End Sub
     ''' <summary>
-    ''' Mirror of checkdriveclick, again with no flag checkbox.
+    ''' Mirror of checkdriveclick: chkclickdrive becomes True and the four boxes are cleared.
     ''' </summary>
     Private Sub uncheckdriveclick()
-        tsbfiledeskcompselect.Text = "Select All Shift+Click Options"
+        chkclickdrive.Checked = True
+        tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
         chkdrivesadminclick.Checked = False
         chkdrivesdefragclick.Checked = False
         chkdrivescleanupclick.Checked = False
@@ -552,21 +558,23 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' The drive icon entries also keep no flag checkbox. Only a caption and the four drive icon
-    ''' boxes change here.
+    ''' Selects the four drive icon entries, with chkicondrive set to False and the icon caption
+    ''' updated.
     ''' </summary>
     Private Sub checkdriveicon()
-        tsbfiledeskcompselect.Text = "Disselect All Icon Options"
+        chkicondrive.Checked = False
+        tsbfiledeskcompselectallicon.Text = "Disselect All Icon Options"
         chkdrivesadminicon.Checked = True
         chkdrivesdefragicon.Checked = True
         chkdrivescleanupicon.Checked = True
         chkdrivesmanageicon.Checked = True
     End Sub
     ''' <summary>
-    ''' Mirror of checkdriveicon, clearing the four drive icon boxes.
+    ''' Mirror of checkdriveicon, clearing the four drive icon boxes and setting chkicondrive to True.
     ''' </summary>
     Private Sub uncheckdriveicon()
-        tsbfiledeskcompselect.Text = "Select All Icon Options"
+        chkicondrive.Checked = True
+        tsbfiledeskcompselectallicon.Text = "Select All Icon Options"
         chkdrivesadminicon.Checked = False
         chkdrivesdefragicon.Checked = False
         chkdrivescleanupicon.Checked = False

@@ -45,12 +45,13 @@ Partial Public Class main
         tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
     End Sub
 
-    ''' <summary>
-    ''' The toolbar is not touched here, so it keeps the text and enabled state left by the
-    ''' previously selected tab.
-    ''' </summary>
     Private Sub tsdrives_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsdrives.Click
+        toolbarenable()
         tabsmenus.SelectedTab = tabdrive
+
+        tsbfiledeskcompselect.Text = "Select All Drive Menu Options"
+        tsbfiledeskcompselectallicon.Text = "Select All Icon Options"
+        tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
     End Sub
 
     Private Sub tsbackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbackup.Click
