@@ -6,7 +6,6 @@ Imports Xunit
 ''' <summary>The Backup tab and the help button, through main and the Windows stand-ins.</summary>
 Public Class BackupTabTests
 
-    Private Const FileAdmin As String = "HKEY_CLASSES_ROOT\Directory\shell\runas"
     Private Const SystemRestoreKey As String = "HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows NT\CurrentVersion\SystemRestore"
 
     ''' <summary>Mono writes registry changes to disk about three seconds after they are made; regedit reads the disk.</summary>

@@ -6,7 +6,6 @@ Imports Xunit
 ''' <summary>The start, the first run and the jobs of the four menu tabs, through main.</summary>
 Public Class MenuTabTests
 
-    Private Const FileAdmin As String = "HKEY_CLASSES_ROOT\Directory\shell\runas"
     Private Const DeskAdmin As String = "HKEY_CLASSES_ROOT\DesktopBackground\shell\Administrative Tools"
     Private Const CompAdmin As String = "HKEY_CLASSES_ROOT\CLSID\{20D04FE0-3AEA-1069-A2D8-08002B30309D}\shell\Administrative Tools"
     Private Const DriveAdmin As String = "HKEY_CLASSES_ROOT\Drive\shell\cmd"

@@ -11,6 +11,8 @@ Imports Right_Click_Extenderv2
 ''' </summary>
 Module Ui
 
+    Public Const FileAdmin As String = "HKEY_CLASSES_ROOT\Directory\shell\runas"
+
     Sub Run(ByVal steps As Action, Optional ByVal seconds As Integer = 60)
         Dim failure As Exception = Nothing
         Dim thread As New Threading.Thread(Sub()
