@@ -48,9 +48,10 @@ Module Regedit
             Case "HKEY_CURRENT_CONFIG" : root = Registry.CurrentConfig
             Case Else : Return Nothing
         End Select
-        If parts.Length = 1 OrElse parts(1).Trim("\"c) = "" Then Return root
-        If create Then Return root.CreateSubKey(parts(1).Trim("\"c))
-        Return root.OpenSubKey(parts(1).Trim("\"c))
+        Dim subkey = If(parts.Length = 1, "", parts(1).Trim("\"c))
+        If subkey = "" Then Return root
+        If create Then Return root.CreateSubKey(subkey)
+        Return root.OpenSubKey(subkey)
     End Function
 
     Sub Export(ByVal key As RegistryKey, ByVal path As String, ByVal output As Text.StringBuilder)
