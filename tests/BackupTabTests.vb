@@ -102,6 +102,26 @@ Public Class BackupTabTests
     End Sub
 
     <Fact>
+    Sub OpenSystemRestoreStartsTheSystemRestoreWindow()
+        Ui.Run(Sub()
+                   Dim form = StartMain()
+                   Dim before = Diagnostics.Process.GetProcesses().Select(Function(p) p.Id).ToArray()
+                   form.tsbackup.PerformClick()
+                   form.btnsettingsopenrestore.PerformClick()
+                   ' /windows/system32/rstrui.exe, the stand-in, shows its list in an xmessage window titled System Restore;
+                   ' Mono names that process xmessage or /usr/bin/xmessage.
+                   Dim window As Diagnostics.Process = Nothing
+                   Assert.True(WaitFor(Function()
+                                           window = Diagnostics.Process.GetProcesses().FirstOrDefault(Function(p) Not before.Contains(p.Id) AndAlso p.ProcessName.EndsWith("xmessage"))
+                                           Return window IsNot Nothing
+                                       End Function, 10))
+                   Dim commandLine = IO.File.ReadAllText("/proc/" & window.Id & "/cmdline")
+                   window.Kill()
+                   Assert.Contains("System Restore", commandLine)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub RemoveDeletesBackupsAndTheCopiedRightClickFiles()
         Ui.Run(Sub()
                    Dim form = StartMain()

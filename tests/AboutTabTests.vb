@@ -1,0 +1,24 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>The About tab's links, through main and the Process stand-in.</summary>
+Public Class AboutTabTests
+
+    <Fact>
+    Sub WebAndMailLinksGoToTheOpenerAndMainStaysOpen()
+        Ui.Run(Sub()
+                   Dim form = StartMain()
+                   ' An xdg-open in the working folder is found first; this one notes each address it was given.
+                   IO.File.WriteAllText("xdg-open", "#!/bin/sh" & vbLf & "echo ""$@"" >> opened.txt" & vbLf)
+                   Process.Start("chmod", "+x xdg-open").WaitForExit()
+                   Dim onLinkClicked = GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                   For Each link In {form.lnkabouttwc, form.lnkaboutcontact}
+                       onLinkClicked.Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+                   Next
+                   Assert.True(WaitFor(Function() IO.File.Exists("opened.txt") AndAlso IO.File.ReadAllLines("opened.txt").Length = 2, 10))
+                   Assert.Equal({"http://www.publisher.example/", "mailto:developer@mail.example"}, IO.File.ReadAllLines("opened.txt"))
+                   Assert.True(form.Visible)
+               End Sub)
+    End Sub
+
+End Class
