@@ -1726,7 +1726,7 @@ Module compmenus
             ' once with the key.
             If main.chkcomprecycle.Checked = True Then
 
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{20D04FE0-3AEA-1069-A2D8-08002B30309D}\Shell\Recycle", "", "MSPaint")
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{20D04FE0-3AEA-1069-A2D8-08002B30309D}\Shell\Recycle", "", "Empty Recycle Bin")
                 ' This verb is run by shell COM objects rather than a command line. The
                 ' CommandStateHandler class ID decides the verb's state in the menu.
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\CLSID\{20D04FE0-3AEA-1069-A2D8-08002B30309D}\Shell\Recycle", "CommandStateHandler", "{c9298eef-69dd-4cdd-b153-bdbc38486781}")

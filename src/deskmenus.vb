@@ -1416,7 +1416,7 @@ Module deskmenus
         End Try
         Try
             If (main.chkdeskrecycle.Checked = True) Then
-                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\DesktopBackground\Shell\Recycle", "", "MSPaint")
+                My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\DesktopBackground\Shell\Recycle", "", "Empty Recycle Bin")
                 ' CommandStateHandler names a COM object the shell asks about the verb's state.
                 ' The CLSID is written as given.
                 My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\DesktopBackground\Shell\Recycle", "CommandStateHandler", "{c9298eef-69dd-4cdd-b153-bdbc38486781}")

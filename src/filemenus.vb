@@ -24,9 +24,9 @@ Module filemenus
         Dim filemenuregister As RegistryKey = Registry.ClassesRoot.OpenSubKey("exefile\shell\Register")
         Dim filemenucopyto As RegistryKey = Registry.ClassesRoot.OpenSubKey("AllFilesystemObjects\shellex\ContextMenuHandlers\{C2FBB630-2971-11D1-A18C-00C04FD75D13}")
         ' These two read a value, not a subkey. Any value present checks the box, whatever its
-        ' data, even 0.
+        ' data, even 0. The Policies key may be missing, which reads as no value.
         Dim filemenuendec = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True).GetValue("EncryptionContextMenu")
-        Dim filemenusendtodrives = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True).GetValue("NoDrivesInSendToMenu")
+        Dim filemenusendtodrives = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)?.GetValue("NoDrivesInSendToMenu")
         Dim filemenumoveto As RegistryKey = Registry.ClassesRoot.OpenSubKey("AllFilesystemObjects\shellex\ContextMenuHandlers\{C2FBB631-2971-11D1-A18C-00C04FD75D13}")
         Dim filemenutoggle As RegistryKey = Registry.ClassesRoot.OpenSubKey("Directory\Background\shell\Toggle")
         Dim filemenuselectall As RegistryKey = Registry.ClassesRoot.OpenSubKey("Directory\Background\shell\SelectAll")
@@ -445,8 +445,9 @@ Module filemenus
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\shell\runas", "NoWorkingDirectory", "")
             ' %L is the selected folder's long path. pushd changes to it, mapping a drive letter
             ' for a UNC path, before the window title is set. /k keeps the prompt open afterwards.
-            ' Chr(34) is the double quote.
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\shell\runas\command", "", "cmd.exe /k " & Chr(34) & "pushd %L && title Command Prompt" & Chr(34))
+            ' Chr(34) is the double quote. The quotes around %L keep a folder name with & or
+            ' other command characters one path for pushd.
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\Directory\shell\runas\command", "", "cmd.exe /k " & Chr(34) & "pushd " & Chr(34) & "%L" & Chr(34) & " && title Command Prompt" & Chr(34))
         Else
             If main.chkfileadmin.Checked = False Then
                 If My.Computer.Registry.ClassesRoot.OpenSubKey("Directory\shell\runas") Is Nothing Then
@@ -602,21 +603,21 @@ Module filemenus
         If main.chkfileregister.Checked = True Then
             ' The & marks the next letter as the menu item's access key.
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shell\register", "", "&Register")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shell\register\command", "", "\" & Chr(34) & "%1\" & Chr(34) & " /REGSERVER\")
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shell\register\command", "", Chr(34) & "%1" & Chr(34) & " /REGSERVER")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shell\unregister", "", "&UnRegister")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shell\unregister\command", "", "\" & Chr(34) & "%1\" & Chr(34) & " /UNREGSERVER")
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\exefile\shell\unregister\command", "", Chr(34) & "%1" & Chr(34) & " /UNREGSERVER")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\dllfile\shell\register", "", "&Register")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\dllfile\shell\register\command", "", "regsvr32 \" & Chr(34) & "%1\" & Chr(34))
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\dllfile\shell\register\command", "", "regsvr32 " & Chr(34) & "%1" & Chr(34))
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\dllfile\shell\unregister", "", "&UnRegister")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\dllfile\shell\unregister\command", "", "regsvr32 /u \" & Chr(34) & "%1\" & Chr(34))
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\dllfile\shell\unregister\command", "", "regsvr32 /u " & Chr(34) & "%1" & Chr(34))
             ' These two values are written on the ocxfile class itself, not on a verb, and removal
             ' leaves them in place.
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile", "Content Type", "application/x-msdownload")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile", "Custom Control", "")
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile\shell\register", "", "&Register")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile\shell\register\command", "", "regsvr32 \" & Chr(34) & "%1\" & Chr(34))
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile\shell\register\command", "", "regsvr32 " & Chr(34) & "%1" & Chr(34))
             My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile\shell\unregister", "", "&UnRegister")
-            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile\shell\unregister\command", "", "regsvr32 /u \" & Chr(34) & "%1\" & Chr(34))
+            My.Computer.Registry.SetValue("HKEY_CLASSES_ROOT\ocxfile\shell\unregister\command", "", "regsvr32 /u " & Chr(34) & "%1" & Chr(34))
         Else
             If main.chkfileregister.Checked = False Then
                 ' The exefile register key stands for all six register and unregister keys on
@@ -806,6 +807,7 @@ Module filemenus
                 If My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\*\shell\Hide File", "icon", Nothing) Is Nothing Then
                 Else
                     My.Computer.Registry.ClassesRoot.OpenSubKey("*\shell\Hide File", True).DeleteValue("icon")
+                    My.Computer.Registry.ClassesRoot.OpenSubKey("*\shell\UnHide File", True).DeleteValue("icon", False)
                 End If
             End If
         End If
@@ -820,6 +822,7 @@ Module filemenus
                     If My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\Directory\shell\Hide Folder", "icon", Nothing) Is Nothing Then
                     Else
                         My.Computer.Registry.ClassesRoot.OpenSubKey("Directory\shell\Hide Folder", True).DeleteValue("icon")
+                        My.Computer.Registry.ClassesRoot.OpenSubKey("Directory\shell\UnHide Folder", True).DeleteValue("icon", False)
                     End If
                 End If
             End If
@@ -956,6 +959,7 @@ Module filemenus
                 If My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\*\shell\Hide File", "extended", Nothing) Is Nothing Then
                 Else
                     My.Computer.Registry.ClassesRoot.OpenSubKey("*\shell\Hide File", True).DeleteValue("extended")
+                    My.Computer.Registry.ClassesRoot.OpenSubKey("*\shell\UnHide File", True).DeleteValue("extended", False)
                 End If
             End If
         End If
@@ -970,6 +974,7 @@ Module filemenus
                     If My.Computer.Registry.GetValue("HKEY_CLASSES_ROOT\Directory\shell\Hide Folder", "extended", Nothing) Is Nothing Then
                     Else
                         My.Computer.Registry.ClassesRoot.OpenSubKey("Directory\shell\Hide Folder", True).DeleteValue("extended")
+                        My.Computer.Registry.ClassesRoot.OpenSubKey("Directory\shell\UnHide Folder", True).DeleteValue("extended", False)
                     End If
                 End If
             End If

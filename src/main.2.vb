@@ -532,8 +532,8 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' The empty Catch swallows any failure. If the first delete throws, the Backups folder is left
-    ''' in place and the label is not updated.
+    ''' The Catch reports any failure. If the first delete throws, the Backups folder is left in
+    ''' place and the label is not updated.
     ''' </summary>
     Private Sub btnrestoreandremove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnrestoreandremove.Click
         Dim currenttime As Date = Now
@@ -551,7 +551,7 @@ Partial Public Class main
             lblsettingsbackup.Visible = True
             lblsettingsbackup.Text = "Removed the Backup files and RightClickFiles folder from your System32 Folder at " & currenttime.ToShortTimeString
         Catch
-
+            MsgBox("Could not remove the Backup files and RightClickFiles folder")
         End Try
     End Sub
 
@@ -564,11 +564,10 @@ Partial Public Class main
         ' before it ended.
         Dim currenttime As Date = Now
         Dim objFS As Object
-        ' The WMI SystemRestore object is late bound as Object. The CreateRestorePoint call below
-        ' is resolved only at run time.
-        objFS = GetObject("winmgmts:\\.\root\default:Systemrestore")
-
         Try
+            ' The WMI SystemRestore object is late bound as Object. The CreateRestorePoint call
+            ' below is resolved only at run time. Where it is unavailable, the Catch reports it.
+            objFS = GetObject("winmgmts:\\.\root\default:Systemrestore")
             If Not (objFS Is Nothing) Then
                 progress.Visible = True
                 Me.Text = "Generating Restore Point, Please Wait..."
@@ -671,10 +670,11 @@ Partial Public Class main
                 progress.Visible = False
             End If
         Catch
-            ' An exception here stops the timer but leaves the progress bar visible and the cursor
-            ' as it was.
+            ' An exception here stops the timer, says so and puts the cursor and progress bar back.
             timrbackup.Enabled = False
-
+            MsgBox("Could not back up your Registry")
+            Me.Cursor = Cursors.Default
+            progress.Visible = False
         End Try
     End Sub
 
@@ -710,12 +710,17 @@ Partial Public Class main
                 frmfirstrun.Text = "Right-Click Extender v2"
                 timrdefault.Enabled = False
                 progress.Visible = False
-                ' The Continue button on the first-run form becomes usable only after both export
-                ' calls and all three delays have run.
+                ' The Continue button on the first-run form becomes usable after both export calls
+                ' and all three delays have run, or after a failure in the Catch below.
                 frmfirstrun.btncontinue.Enabled = True
             End If
         Catch
+            ' The first-run window is left usable, so the user can go on without the default backup.
             timrdefault.Enabled = False
+            MsgBox("Could not back up your Registry")
+            Me.Cursor = Cursors.Default
+            progress.Visible = False
+            frmfirstrun.btncontinue.Enabled = True
         End Try
     End Sub
 

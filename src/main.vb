@@ -25,6 +25,8 @@ Partial Public Class main
         tsbfiledeskcompselect.Text = "Select All File Menu Options"
         tsbfiledeskcompselectallicon.Text = "Select All Icon Options"
         tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
+        tsbfiledeskcompselectallicon.Enabled = Not chkfileyes.Checked
+        tsbfiledeskcompselectallclick.Enabled = Not chkfileyes.Checked
     End Sub
 
     Private Sub tsdesk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsdesk.Click
@@ -34,6 +36,8 @@ Partial Public Class main
         tsbfiledeskcompselect.Text = "Select All Desk Menu Options"
         tsbfiledeskcompselectallicon.Text = "Select All Icon Options"
         tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
+        tsbfiledeskcompselectallicon.Enabled = Not chkdeskyes.Checked
+        tsbfiledeskcompselectallclick.Enabled = Not chkdeskyes.Checked
     End Sub
 
     Private Sub tscomp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tscomp.Click
@@ -43,6 +47,8 @@ Partial Public Class main
         tsbfiledeskcompselect.Text = "Select All My Computer Menu Options"
         tsbfiledeskcompselectallicon.Text = "Select All Icon Options"
         tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
+        tsbfiledeskcompselectallicon.Enabled = Not chkcompyes.Checked
+        tsbfiledeskcompselectallclick.Enabled = Not chkcompyes.Checked
     End Sub
 
     Private Sub tsdrives_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsdrives.Click
@@ -52,6 +58,8 @@ Partial Public Class main
         tsbfiledeskcompselect.Text = "Select All Drive Menu Options"
         tsbfiledeskcompselectallicon.Text = "Select All Icon Options"
         tsbfiledeskcompselectallclick.Text = "Select All Shift+Click Options"
+        tsbfiledeskcompselectallicon.Enabled = Not chkdriveyes.Checked
+        tsbfiledeskcompselectallclick.Enabled = Not chkdriveyes.Checked
     End Sub
 
     Private Sub tsbackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbackup.Click
@@ -76,8 +84,8 @@ Partial Public Class main
         Try
 
             ' The relative path resolves against the current working directory, not the
-            ' executable's folder. The existence of Backups is the only first-run test, so once it
-            ' exists none of these steps run again, even if a later step in this block threw.
+            ' executable's folder. The existence of Backups is the only first-run test. The scripts
+            ' are copied before it is made, so a start whose copy threw runs the first run again.
             If IO.Directory.Exists("Backups") Then
 
             Else
@@ -87,9 +95,9 @@ Partial Public Class main
                 frmfirstrun.lblfirstrun.Visible = True
                 frmfirstrun.Text = "Creating Application Directories and Backing up your Registry"
 
+                movevbsfiles()
                 IO.Directory.CreateDirectory("Backups")
                 IO.Directory.CreateDirectory("Backups\Default")
-                movevbsfiles()
                 ' The timer is enabled only on the first-run path; a normal start never enables it
                 ' here.
                 timrdefault.Enabled = True
@@ -112,14 +120,13 @@ Partial Public Class main
 
     ''' <summary>
     ''' Copies the helper script folder into the system folder. It is called only on first run,
-    ''' after the backup folders are created.
+    ''' before the backup folders are created.
     ''' </summary>
     Private Sub movevbsfiles()
-        ' Both paths are fixed, and the source is relative to the working directory. This overload
-        ' of CopyDirectory does not overwrite, so it throws IOException if any file already exists
-        ' under the target folder. Writing under the Windows folder needs elevated rights. Any
-        ' exception reaches the Catch in main_Load.
-        My.Computer.FileSystem.CopyDirectory("RightClickFiles", "C:\Windows\System32\RightClickFiles")
+        ' Both paths are fixed, and the source is relative to the working directory. Files already
+        ' under the target folder are overwritten. Writing under the Windows folder needs elevated
+        ' rights. Any exception reaches the Catch in main_Load.
+        My.Computer.FileSystem.CopyDirectory("RightClickFiles", "C:\Windows\System32\RightClickFiles", True)
     End Sub
 #End Region
 
@@ -140,9 +147,8 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' Only the main select button and Undo are re-enabled here. The icon and Shift+click select
-    ''' buttons keep whatever Enabled state they already had, so after a visit to Backup or About
-    ''' they stay disabled.
+    ''' Only the main select button and Undo are re-enabled here. Each menu tab's handler enables
+    ''' the icon and Shift+click select buttons while that tab's options are all selected.
     ''' </summary>
     Private Sub toolbarenable()
         tsbfiledeskcompselect.Enabled = True

@@ -78,18 +78,8 @@ Public Class BackupTabTests
                    Dim form = StartMain()
                    Registry.SetValue(SystemRestoreKey, "DisableSR", 1)
                    IO.File.Delete(SystemRestore.PointsFile)
-                   ' The program's message box is modal: this timer ticks inside it and closes it.
                    Dim messages As Integer = 0
-                   Dim closer As New Timer() With {.Interval = 200}
-                   AddHandler closer.Tick, Sub()
-                                               For Each open In Application.OpenForms.Cast(Of Form)().ToArray()
-                                                   If open.GetType().Name = "MessageBoxForm" Then
-                                                       messages += 1
-                                                       open.Close()
-                                                   End If
-                                               Next
-                                           End Sub
-                   closer.Start()
+                   Dim closer = CloseMessages(Sub() messages += 1)
                    form.tsbackup.PerformClick()
                    form.btnsettingscreaterestore.PerformClick()
                    Assert.True(WaitFor(Function() Not form.timrrestore.Enabled, 30))

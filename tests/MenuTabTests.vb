@@ -9,6 +9,7 @@ Public Class MenuTabTests
     Private Const DeskAdmin As String = "HKEY_CLASSES_ROOT\DesktopBackground\shell\Administrative Tools"
     Private Const CompAdmin As String = "HKEY_CLASSES_ROOT\CLSID\{20D04FE0-3AEA-1069-A2D8-08002B30309D}\shell\Administrative Tools"
     Private Const DriveAdmin As String = "HKEY_CLASSES_ROOT\Drive\shell\cmd"
+    Private Const PoliciesKey As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
 
     ''' <summary>The program's start, seen from inside: what OnCreateMainForm makes the main form.</summary>
     Private Class Start
@@ -64,18 +65,58 @@ Public Class MenuTabTests
     End Sub
 
     <Fact>
-    Sub LoadTicksWhatTheRegistryHoldsOnEachTab()
+    Sub FirstRunWhoseScriptCopyFailsRunsAgainAtTheNextStart()
+        Ui.Run(Sub()
+                   NewWorkingFolder(True)
+                   ' A file where the script folder goes makes the copy throw, as System32 does without rights.
+                   IO.File.WriteAllText("C:\Windows\System32\RightClickFiles", "")
+                   Dim messages As Integer = 0
+                   Dim closer = CloseMessages(Sub() messages += 1)
+                   ShowMain().Close()
+                   closer.Stop()
+                   Assert.Equal(1, messages)
+                   Assert.False(IO.Directory.Exists("Backups"))
+
+                   IO.File.Delete("C:\Windows\System32\RightClickFiles")
+                   ShowMain()
+                   Dim firstrun = Right_Click_Extenderv2.My.MyProject.Forms.frmfirstrun
+                   Assert.True(firstrun.Visible)
+                   Assert.True(IO.File.Exists(IO.Path.Combine("C:\Windows\System32\RightClickFiles", "SelectAll.vbs")))
+                   Assert.True(WaitFor(Function() firstrun.btncontinue.Enabled, 40))
+               End Sub, 90)
+    End Sub
+
+    <Fact>
+    Sub LoadTicksWhatTheRegistryHoldsOnEachTabEvenWithoutThePoliciesKey()
         Ui.Run(Sub()
                    NewWorkingFolder(False)
                    For Each key In {FileAdmin, DeskAdmin, CompAdmin, DriveAdmin}
                        Registry.SetValue(key, "icon", "cmd.exe")
                        Registry.SetValue(key, "extended", "")
                    Next
-                   Dim form = ShowMain()
-                   For Each boxes In AdminBoxes(form)
-                       Assert.All(boxes, Sub(box) Assert.True(box.Checked, box.Name))
-                   Next
-                   Assert.False(form.chkfilenotepad.Checked)
+                   Registry.CurrentUser.DeleteSubKeyTree(PoliciesKey)
+                   Try
+                       Dim form = ShowMain()
+                       For Each boxes In AdminBoxes(form)
+                           Assert.All(boxes, Sub(box) Assert.True(box.Checked, box.Name))
+                       Next
+                       Assert.False(form.chkfilenotepad.Checked Or form.chkfilesendtodrives.Checked)
+                   Finally
+                       Registry.CurrentUser.CreateSubKey(PoliciesKey).Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Sub ApplyWritesCommandsThatKeepTheClickedPathOneQuotedArgument()
+        Ui.Run(Sub()
+                   Dim form = StartMain()
+                   form.chkfileadmin.Checked = True
+                   form.chkfileregister.Checked = True
+                   form.tsapply.PerformClick()
+                   Assert.Equal("cmd.exe /k ""pushd ""%L"" && title Command Prompt""", Registry.GetValue(FileAdmin & "\command", "", Nothing))
+                   Assert.Equal("""%1"" /REGSERVER", Registry.GetValue("HKEY_CLASSES_ROOT\exefile\shell\register\command", "", Nothing))
+                   Assert.Equal("regsvr32 /u ""%1""", Registry.GetValue("HKEY_CLASSES_ROOT\ocxfile\shell\unregister\command", "", Nothing))
                End Sub)
     End Sub
 

@@ -20,6 +20,22 @@ Public Class ToolbarTests
     End Sub
 
     <Fact>
+    Sub FileTabAfterBackupKeepsIconAndShiftClickSelectUsableOnceAllIsSelected()
+        Ui.Run(Sub()
+                   Dim form = StartMain()
+                   form.tsfile.PerformClick()
+                   Application.DoEvents()
+                   form.tsbfiledeskcompselect.PerformClick()
+                   form.tsbackup.PerformClick()
+                   form.tsfile.PerformClick()
+                   Application.DoEvents()
+                   Assert.True(form.tsbfiledeskcompselectallicon.Enabled And form.tsbfiledeskcompselectallclick.Enabled)
+                   form.tsbfiledeskcompselectallicon.PerformClick()
+                   Assert.True(form.chkfileadminicon.Checked)
+               End Sub)
+    End Sub
+
+    <Fact>
     Sub DrivesTabAfterBackupSelectsAndDeselectsWithEachCaptionOnItsOwnButton()
         Ui.Run(Sub()
                    Dim form = StartMain()

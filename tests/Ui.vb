@@ -44,6 +44,24 @@ Module Ui
     End Function
 
     ''' <summary>
+    ''' The program's message boxes are modal: the timer this starts ticks inside them, closes each one
+    ''' and calls closed. Stop it when done.
+    ''' </summary>
+    Function CloseMessages(ByVal closed As Action) As Timer
+        Dim closer As New Timer() With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each open In Application.OpenForms.Cast(Of Form)().ToArray()
+                                        If open.GetType().Name = "MessageBoxForm" Then
+                                            closed()
+                                            open.Close()
+                                        End If
+                                    Next
+                                End Sub
+        closer.Start()
+        Return closer
+    End Function
+
+    ''' <summary>
     ''' Starts main the way the program does, in a new working folder that holds the program's
     ''' RightClickFiles. Without firstRun, a Backups folder marks the first run as done. The registry
     ''' starts without the entries the tests write.
