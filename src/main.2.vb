@@ -592,10 +592,11 @@ Partial Public Class main
                     timrrestore.Enabled = False
                     progress.Visible = False
                 Else
+                    ' The timer stops before the message, so it does not tick again while it shows.
+                    timrrestore.Enabled = False
                     MsgBox("There was a problem creating a Restore Point. Check your settings and try again")
 
                     Me.Cursor = Cursors.Default
-                    timrrestore.Enabled = False
                     progress.Value = 0
                     progress.Visible = False
                 End If
@@ -603,9 +604,9 @@ Partial Public Class main
         Catch
             ' Any exception raised inside the Try ends up here and shows this same message,
             ' including a failed late-bound call.
+            timrrestore.Enabled = False
             MsgBox("System Restore is currently disabled, enable System Restore to use this program")
             Me.Cursor = Cursors.Default
-            timrrestore.Enabled = False
             progress.Value = 0
             progress.Visible = False
         End Try
