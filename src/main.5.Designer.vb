@@ -1,4 +1,0 @@
-Partial Class main
-    Inherits System.Windows.Forms.Form
-
-End Class
