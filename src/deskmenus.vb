@@ -1062,9 +1062,9 @@ Module deskmenus
     ''' deskmenusexists found that key.
     ''' </summary>
     Function deskmenusnipextendedexists()
-        Dim spipcheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\Shell\Snipping Tool", True).GetValue("extended")
+        Dim snipcheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\Shell\Snipping Tool", True).GetValue("extended")
         Try
-            If (spipcheck Is Nothing) Then
+            If (snipcheck Is Nothing) Then
                 main.chkdesksnipclick.Checked = False
             Else
                 main.chkdesksnipclick.Checked = True

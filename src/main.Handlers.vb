@@ -472,7 +472,7 @@ Partial Public Class main
         Process.Start("mailto:developer@mail.example")
     End Sub
 
-    Private Sub tsbhelpfile_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbhelpfile.Click
+    Private Sub tsbhelpfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbhelpfile.Click
         ' The help file name is relative, so Notepad looks for it in the current working
         ' directory.
         Process.Start("notepad.exe", "QuickInfoHelp.txt")
@@ -487,7 +487,7 @@ Partial Public Class main
 
     End Sub
 
-    Private Sub btnsettingsrestoreregistry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsettingsrestoredefaultregistry.Click
+    Private Sub btnsettingsrestoredefaultregistry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsettingsrestoredefaultregistry.Click
         ' Taken before the imports are started. regedit runs separately, so the time shown is when
         ' they were launched, not when they finished.
         Dim currenttime As Date = Now
@@ -508,7 +508,7 @@ Partial Public Class main
     ''' The click only prepares the UI and starts the timer. The restore point is created in the
     ''' next timrrestore tick, after this handler returns and the label is hidden.
     ''' </summary>
-    Private Sub btncreaterestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsettingscreaterestore.Click
+    Private Sub btnsettingscreaterestore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnsettingscreaterestore.Click
         lblsettingssuccessful.Visible = False
         ' Setting progress.Value above Maximum throws. Fixing Maximum at 100 keeps the 33, 66 and
         ' 100 steps in timrrestore in range.
@@ -563,12 +563,12 @@ Partial Public Class main
         ' Captured before the delays, so the label shows when the tick started, about nine seconds
         ' before it ended.
         Dim currenttime As Date = Now
-        Dim objFS As Object
+        Dim objrestore As Object
         Try
             ' The WMI SystemRestore object is late bound as Object. The CreateRestorePoint call
             ' below is resolved only at run time. Where it is unavailable, the Catch reports it.
-            objFS = GetObject("winmgmts:\\.\root\default:Systemrestore")
-            If Not (objFS Is Nothing) Then
+            objrestore = GetObject("winmgmts:\\.\root\default:Systemrestore")
+            If Not (objrestore Is Nothing) Then
                 progress.Visible = True
                 Me.Text = "Generating Restore Point, Please Wait..."
                 Restoring(10)
@@ -580,7 +580,7 @@ Partial Public Class main
                 Me.Cursor = Cursors.WaitCursor
                 ' CreateRestorePoint returns 0 on success. Any other return value goes to the Else
                 ' branch and its message box.
-                If objFS.CreateRestorePoint("Generated with Right-Click Extender", 12, 100) = 0 Then
+                If objrestore.CreateRestorePoint("Generated with Right-Click Extender", 12, 100) = 0 Then
                     Me.Text = "Generating Restore Point, Please Wait..."
                     Restoring(30)
                     progress.Value = 100
@@ -680,9 +680,9 @@ Partial Public Class main
     End Sub
 
     ''' <summary>
-    ''' Writes the default backups that btnsettingsrestoreregistry later imports. Windows file paths
-    ''' are not case-sensitive, so Backups\default here and Backups\Default there name the same
-    ''' folder.
+    ''' Writes the default backups that btnsettingsrestoredefaultregistry later imports. Windows
+    ''' file paths are not case-sensitive, so Backups\default here and Backups\Default there name
+    ''' the same folder.
     ''' </summary>
     Private Sub timrdefault_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timrdefault.Tick
         Dim currenttime As Date = Now
