@@ -18,8 +18,6 @@ Module drivemenus
         drivesdefrag = Registry.ClassesRoot.OpenSubKey("Drive\shell\Defrag")
         Dim drivescleanup As RegistryKey
         drivescleanup = Registry.ClassesRoot.OpenSubKey("Drive\shell\Disk Cleanup")
-        Dim drivesconvert As RegistryKey
-        drivesconvert = Registry.ClassesRoot.OpenSubKey("Drive\shell\Hidedrives")
         Dim drivesmanage As RegistryKey
         drivesmanage = Registry.ClassesRoot.OpenSubKey("Drive\shell\Manage")
         ' Each entry has its own Try, so a failure on one entry still lets the rest of the form

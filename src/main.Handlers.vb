@@ -685,7 +685,6 @@ Partial Public Class main
     ''' the same folder.
     ''' </summary>
     Private Sub timrdefault_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timrdefault.Tick
-        Dim currenttime As Date = Now
         Dim strregedit As String
         strregedit = "C:\windows\regedit.exe"
         Try
