@@ -13,9 +13,7 @@ Module deskmenus
         Dim adminCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Administrative Tools")
         Dim godCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\Shell\GodMode")
         Dim calcCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Calculator")
-        ' Typed as Object rather than RegistryKey. The Is Nothing test below behaves the same for
-        ' either type.
-        Dim manageCheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Computer Manager")
+        Dim manageCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Computer Manager")
         Dim controlCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Control Panel")
         Dim fileCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\File Location")
         Dim defragCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Defragger")
@@ -28,7 +26,7 @@ Module deskmenus
         Dim noteCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Notepad")
         Dim paintCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\MSPaint")
         Dim regCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Regedit")
-        Dim resourceCheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\ResMon")
+        Dim resourceCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\ResMon")
         Dim servicesCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Services")
         Dim snipCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Snipping Tool")
         Dim stickCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Sticky Notes")
@@ -36,10 +34,10 @@ Module deskmenus
         Dim taskCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Task Manager")
         Dim lockCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Lock PC")
         Dim restartCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Restart PC")
-        Dim shutdownCheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Shutdown PC")
+        Dim shutdownCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Shutdown PC")
         Dim sleepCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Sleep PC")
-        Dim hibernateCheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Hibernate PC")
-        Dim diskCheck As Object = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Disk Cleanup")
+        Dim hibernateCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Hibernate PC")
+        Dim diskCheck As Win32.RegistryKey = Registry.ClassesRoot.OpenSubKey("DesktopBackground\shell\Disk Cleanup")
         ' Each item has its own Try. A failure on one item shows a message and moves on to the
         ' next, so several messages can appear in one load.
         Try
