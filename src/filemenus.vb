@@ -671,10 +671,10 @@ Module filemenus
                 ' as on.
                 If My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True).GetValue("EncryptionContextMenu") Is Nothing Then
                 Else
-                    Dim RunOnce As Microsoft.Win32.RegistryKey
-                    RunOnce = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True)
-                    RunOnce.DeleteValue("EncryptionContextMenu")
-                    RunOnce.Close()
+                    Dim ExplorerAdvanced As Microsoft.Win32.RegistryKey
+                    ExplorerAdvanced = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", True)
+                    ExplorerAdvanced.DeleteValue("EncryptionContextMenu")
+                    ExplorerAdvanced.Close()
                 End If
             End If
         End If
@@ -688,10 +688,10 @@ Module filemenus
             If main.chkfilesendtodrives.Checked = False Then
                 If My.Computer.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True).GetValue("NoDrivesInSendToMenu") Is Nothing Then
                 Else
-                    Dim RunOnce As Microsoft.Win32.RegistryKey
-                    RunOnce = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
-                    RunOnce.DeleteValue("NoDrivesInSendToMenu")
-                    RunOnce.Close()
+                    Dim ExplorerPolicies As Microsoft.Win32.RegistryKey
+                    ExplorerPolicies = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
+                    ExplorerPolicies.DeleteValue("NoDrivesInSendToMenu")
+                    ExplorerPolicies.Close()
                 End If
             End If
         End If
