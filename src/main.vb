@@ -65,13 +65,13 @@ Partial Public Class main
     Private Sub tsbackup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbackup.Click
         tabsmenus.SelectedTab = tabbackup
 
-        toolbardissable()
+        toolbardisable()
     End Sub
 
     Private Sub tsabout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsabout.Click
         tabsmenus.SelectedTab = tababout
 
-        toolbardissable()
+        toolbardisable()
     End Sub
 
     Private Sub tsclose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsclose.Click
@@ -134,7 +134,7 @@ Partial Public Class main
     ''' <summary>
     ''' Blanks and disables all four toolbar buttons for tabs that have no menu options.
     ''' </summary>
-    Private Sub toolbardissable()
+    Private Sub toolbardisable()
         Me.tsbfiledeskcompselect.Text = "No options available"
         Me.tsbfiledeskcompselectallicon.Text = "No options available"
         Me.tsbfiledeskcompselectallclick.Text = "No options available"
